@@ -1,0 +1,37 @@
+Imports System.Configuration
+Imports System.Xml
+
+Public Class Utill
+
+    ''' <summary>
+    ''' The running program's config file, the same one that OpenExeConfiguration opens, so the
+    ''' XML saves and the appSettings saves write one file.
+    ''' </summary>
+    Public Shared ReadOnly Property APP_CONFIG_PATH As String
+        Get
+            Return ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).FilePath
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Loads the config file into doc and returns its dataSources element
+    ''' (oracle.manageddataaccess.client/version/dataSources).
+    ''' </summary>
+    Public Shared Function GetDataSources(doc As XmlDocument) As XmlElement
+        doc.Load(APP_CONFIG_PATH)
+        Return CType(doc.SelectSingleNode("/configuration/oracle.manageddataaccess.client/version/dataSources"), XmlElement)
+    End Function
+
+    ''' <summary>
+    ''' The connection string saved in appSettings under the alias, taken apart: 0 the Data Source
+    ''' descriptor, 1 host, 2 port, 3 service, 4 user ID, 5 password.
+    ''' </summary>
+    Public Shared Function GetDataSourceByAlias(ByVal [alias] As String) As String()
+        Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
+        Dim connectionString As String = config.AppSettings.Settings([alias]).Value
+        Dim m = Text.RegularExpressions.Regex.Match(connectionString,
+            "User Id=(.*?);Password=(.*?);Data Source=(\(DESCRIPTION=\(ADDRESS=\(PROTOCOL=tcp\)\(HOST=(.*?)\)\(PORT=(.*?)\)\)\(CONNECT_DATA=\(SERVICE_NAME=(.*?)\)\)\));$")
+        Return {m.Groups(3).Value, m.Groups(4).Value, m.Groups(5).Value, m.Groups(6).Value, m.Groups(1).Value, m.Groups(2).Value}
+    End Function
+
+End Class

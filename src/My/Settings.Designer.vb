@@ -34,6 +34,16 @@ Namespace My
                 Me("Outpath") = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Mono's settings provider saves a value that was only read from its default as empty;
+        ''' setting each value to itself before a save keeps it.
+        ''' </summary>
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each value As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
+        End Sub
     End Class
 End Namespace
 

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml
 
 ''' <summary>
-''' Each test starts with no connection in the config file, default settings and an empty output folder.
+''' Each test starts with no connection in the config file, no saved settings and an empty output folder.
 ''' The databases are made by tests/run.sh with stubs/oracle-db.sh.
 ''' </summary>
 Public MustInherit Class UiTest
@@ -17,9 +17,9 @@ Public MustInherit Class UiTest
         Utill.GetDataSources(doc).RemoveAll()
         doc.SelectSingleNode("/configuration/appSettings").RemoveAll()
         doc.Save(Utill.APP_CONFIG_PATH)
-        My.Settings.Winmerge = "00"
-        My.Settings.Outpath = ""
-        My.Settings.Save()
+        Dim saved As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), My.Application.Info.CompanyName)
+        If Directory.Exists(saved) Then Directory.Delete(saved, True)
+        My.Settings.Reload()
         Dialogs.Reset()
         OutputFolder = Path.Combine(Path.GetTempPath(), "oracleexport-test")
         If Directory.Exists(OutputFolder) Then Directory.Delete(OutputFolder, True)

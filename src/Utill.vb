@@ -7,11 +7,7 @@ Public Class Utill
     ''' The running program's config file, the same one that OpenExeConfiguration opens, so the
     ''' XML saves and the appSettings saves write one file.
     ''' </summary>
-    Public Shared ReadOnly Property APP_CONFIG_PATH As String
-        Get
-            Return ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).FilePath
-        End Get
-    End Property
+    Public Shared ReadOnly APP_CONFIG_PATH As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).FilePath
 
     ''' <summary>
     ''' Loads the config file into doc and returns its dataSources element

@@ -48,9 +48,12 @@ Namespace Oracle.ManagedDataAccess.Client
 
         Private ReadOnly _inner As NpgsqlCommand
 
-        ''' <summary>Bind variables are written :name, as Oracle takes them; Npgsql reads the same form.</summary>
+        ''' <summary>
+        ''' Bind variables are written :name, as Oracle takes them; Npgsql reads the same form. Like
+        ''' Oracle's (CommandTimeout 0), a command runs with no time limit.
+        ''' </summary>
         Public Sub New(commandText As String, connection As OracleConnection)
-            _inner = New NpgsqlCommand(commandText, connection.Inner)
+            _inner = New NpgsqlCommand(commandText, connection.Inner) With {.CommandTimeout = 0}
             Parameters = New OracleParameterCollection(_inner.Parameters)
         End Sub
 

@@ -92,6 +92,39 @@ Public Class ExportTests
     End Sub
 
     <Test>
+    Public Sub AnExportOfTwoConnectionsStartsWinmergeOnTheirFolders()
+        ' winmerge.exe, first on PATH, keeps the arguments it receives.
+        Dim bin As String = OutputFolder + "-bin"
+        Dim received As String = Path.Combine(bin, "arguments")
+        If Directory.Exists(bin) Then Directory.Delete(bin, True)
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "winmerge.exe"), "#!/bin/sh" + vbLf + "printf '%s\n' ""$@"" > """ + received + """" + vbLf)
+        Process.Start("chmod", "+x " + Path.Combine(bin, "winmerge.exe")).WaitForExit()
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin + Path.PathSeparator + searchPath)
+        Try
+            AddConnection("dev", "oe_test1")
+            AddConnection("test", "oe_test2")
+            My.Settings.Winmerge = "10"
+            My.Settings.Save()
+            Using main = TrialMain("dev")
+                ' Behind the licence check: a second connection column checked, as a licensed user may.
+                main.chkCon2.Checked = True
+                main.cmbCon2.Text = "test"
+                Dialogs.Queue("Yes")
+                Dialogs.Queue("OK")
+                Dialogs.Queue("OK")
+                main.btnExport.PerformClick()
+                WaitFor(Function() File.Exists(received) AndAlso File.ReadAllLines(received).Length = 3)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        Assert.AreEqual("エクスポートが完了しました。", Dialogs.Seen.Last())
+        CollectionAssert.AreEqual({"/r", OutputFolder + "\dev", OutputFolder + "\test"}, File.ReadAllLines(received))
+    End Sub
+
+    <Test>
     Public Sub ARefusingDatabaseEndsInAnErrorWithTheCauseLogged()
         AddConnection("bad", "oe_test1", "wrong")
         Using main = TrialMain("bad")

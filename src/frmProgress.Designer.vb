@@ -20,7 +20,6 @@ Partial Class frmProgress
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmProgress))
         Me.lblMessage = New System.Windows.Forms.Label()
         Me.pbProgress = New System.Windows.Forms.ProgressBar()
         Me.btnCancel = New System.Windows.Forms.Button()
@@ -67,7 +66,6 @@ Partial Class frmProgress
         Me.Controls.Add(Me.pbProgress)
         Me.Controls.Add(Me.lblMessage)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmProgress"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent

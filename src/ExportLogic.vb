@@ -24,7 +24,7 @@ Public Class ExportLogic
         For Each host As InputDto.HostInfo In dto.HostInfoList
             frmLog.LogInstance.InvokeAppendLog("[" + host.HostName + "]")
             Dim source() As String = Utill.GetDataSourceByAlias(host.HostName)
-            Using con As New OracleConnection(String.Format(AppConst.CON_STRING, source(4), source(5), source(0)))
+            Using con As New OracleConnection((New Data.Common.DbConnectionStringBuilder From {{"User Id", source(4)}, {"Password", source(5)}, {"Data Source", source(0)}}).ConnectionString)
                 con.Open()
                 For Each objectType As String In types
                     Using cmd As New OracleCommand(sql, con)

@@ -19,15 +19,16 @@ Public Class Utill
     End Function
 
     ''' <summary>
-    ''' The connection string saved in appSettings under the alias, taken apart: 0 the Data Source
-    ''' descriptor, 1 host, 2 port, 3 service, 4 user ID, 5 password.
+    ''' The connection string saved in appSettings under the alias (a value holding ; = or a quote
+    ''' is quoted there), taken apart: 0 the Data Source descriptor, 1 host, 2 port, 3 service,
+    ''' 4 user ID, 5 password.
     ''' </summary>
     Public Shared Function GetDataSourceByAlias(ByVal [alias] As String) As String()
         Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
-        Dim connectionString As String = config.AppSettings.Settings([alias]).Value
-        Dim m = Text.RegularExpressions.Regex.Match(connectionString,
-            "User Id=(.*?);Password=(.*?);Data Source=(\(DESCRIPTION=\(ADDRESS=\(PROTOCOL=tcp\)\(HOST=(.*?)\)\(PORT=(.*?)\)\)\(CONNECT_DATA=\(SERVICE_NAME=(.*?)\)\)\));$")
-        Return {m.Groups(3).Value, m.Groups(4).Value, m.Groups(5).Value, m.Groups(6).Value, m.Groups(1).Value, m.Groups(2).Value}
+        Dim saved As New Data.Common.DbConnectionStringBuilder With {.ConnectionString = config.AppSettings.Settings([alias]).Value}
+        Dim m = Text.RegularExpressions.Regex.Match(CStr(saved("Data Source")),
+            "^\(DESCRIPTION=\(ADDRESS=\(PROTOCOL=tcp\)\(HOST=(.*?)\)\(PORT=(.*?)\)\)\(CONNECT_DATA=\(SERVICE_NAME=(.*?)\)\)\)$")
+        Return {CStr(saved("Data Source")), m.Groups(1).Value, m.Groups(2).Value, m.Groups(3).Value, CStr(saved("User Id")), CStr(saved("Password"))}
     End Function
 
 End Class

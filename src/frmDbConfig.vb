@@ -105,7 +105,7 @@ Public Class frmDbConfig
         ' The untrimmed field text is used here; InputCheck trims only to test for emptiness.
         datasource = String.Format(DATA_SOURCE, txtHost.Text, txtPort.Text, txtService.Text)
         Dim connectionString As String
-        connectionString = String.Format("User Id={0};Password={1};Data Source={2};", txtUserID.Text, txtPassword.Text, datasource)
+        connectionString = (New Data.Common.DbConnectionStringBuilder From {{"User Id", txtUserID.Text}, {"Password", txtPassword.Text}, {"Data Source", datasource}}).ConnectionString
         Dim doc As XmlDocument
         Dim nodes As XmlElement
         ' データソース一覧
@@ -255,7 +255,7 @@ Public Class frmDbConfig
         Dim datasource As String
         datasource = String.Format(DATA_SOURCE, txtHost.Text, txtPort.Text, txtService.Text)
         Dim connectionString As String
-        connectionString = String.Format("User Id={0};Password={1};Data Source={2};", txtUserID.Text, txtPassword.Text, datasource)
+        connectionString = (New Data.Common.DbConnectionStringBuilder From {{"User Id", txtUserID.Text}, {"Password", txtPassword.Text}, {"Data Source", datasource}}).ConnectionString
         Try
             ' Using disposes the connection even when Open throws.
             Using con As New OracleConnection(connectionString)

@@ -331,41 +331,44 @@ Public Class frmMain
     End Sub
 
     Private Sub 追加ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 追加ToolStripMenuItem.Click
-        Dim form As New frmDbConfig("new")
-        If form.WindowState = FormWindowState.Minimized Then
-            form.WindowState = FormWindowState.Normal
-        End If
+        Using form As New frmDbConfig("new")
+            If form.WindowState = FormWindowState.Minimized Then
+                form.WindowState = FormWindowState.Normal
+            End If
 
-        If form.ShowDialog() = Windows.Forms.DialogResult.Yes Then
-            Dim list As New List(Of String)
-            list.Add(cmbCon1.Text)
-            list.Add(cmbCon2.Text)
-            list.Add(cmbCon3.Text)
-            ReLoadComboItems(list)
-        End If
+            If form.ShowDialog() = Windows.Forms.DialogResult.Yes Then
+                Dim list As New List(Of String)
+                list.Add(cmbCon1.Text)
+                list.Add(cmbCon2.Text)
+                list.Add(cmbCon3.Text)
+                ReLoadComboItems(list)
+            End If
+        End Using
 
     End Sub
 
     Private Sub 編集ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 編集ToolStripMenuItem.Click
-        Dim form As New frmDbConfig("update")
-        If form.WindowState = FormWindowState.Minimized Then
-            form.WindowState = FormWindowState.Normal
-        End If
-        form.ShowDialog()
+        Using form As New frmDbConfig("update")
+            If form.WindowState = FormWindowState.Minimized Then
+                form.WindowState = FormWindowState.Normal
+            End If
+            form.ShowDialog()
+        End Using
     End Sub
 
     Private Sub 削除ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 削除ToolStripMenuItem.Click
-        Dim form As New frmDbConfig("delete")
-        If form.WindowState = FormWindowState.Minimized Then
-            form.WindowState = FormWindowState.Normal
-        End If
-        If form.ShowDialog() = Windows.Forms.DialogResult.Yes Then
-            Dim list As New List(Of String)
-            list.Add(cmbCon1.Text)
-            list.Add(cmbCon2.Text)
-            list.Add(cmbCon3.Text)
-            ReLoadComboItems(list)
-        End If
+        Using form As New frmDbConfig("delete")
+            If form.WindowState = FormWindowState.Minimized Then
+                form.WindowState = FormWindowState.Normal
+            End If
+            If form.ShowDialog() = Windows.Forms.DialogResult.Yes Then
+                Dim list As New List(Of String)
+                list.Add(cmbCon1.Text)
+                list.Add(cmbCon2.Text)
+                list.Add(cmbCon3.Text)
+                ReLoadComboItems(list)
+            End If
+        End Using
     End Sub
 
     Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown

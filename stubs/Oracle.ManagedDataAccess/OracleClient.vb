@@ -13,15 +13,17 @@ Namespace Oracle.ManagedDataAccess.Client
 
         ''' <summary>
         ''' Takes "User Id=u;Password=p;Data Source=(DESCRIPTION=(ADDRESS=(PROTOCOL=tcp)(HOST=h)(PORT=n))
-        ''' (CONNECT_DATA=(SERVICE_NAME=s)))" and connects to database s on h:n as u.
+        ''' (CONNECT_DATA=(SERVICE_NAME=s)))" (a value may be quoted, as a connection string allows)
+        ''' and connects to database s on h:n as u.
         ''' </summary>
         Public Sub New(connectionString As String)
+            Dim given As New Data.Common.DbConnectionStringBuilder With {.ConnectionString = connectionString}
             Dim builder As New NpgsqlConnectionStringBuilder With {
                 .Host = Part(connectionString, "\(HOST=([^)]*)\)"),
                 .Port = Integer.Parse(Part(connectionString, "\(PORT=([^)]*)\)")),
                 .Database = Part(connectionString, "\(SERVICE_NAME=([^)]*)\)"),
-                .Username = Part(connectionString, "User Id=([^;]*)"),
-                .Password = Part(connectionString, "Password=([^;]*)"),
+                .Username = CStr(given("User Id")),
+                .Password = CStr(given("Password")),
                 .Pooling = False}
             Inner = New NpgsqlConnection(builder.ConnectionString)
         End Sub

@@ -41,7 +41,7 @@ Public Class DbConfigTests
             CollectionAssert.AreEqual({"dev"}, main.cmbCon3.Items)
         End Using
         CollectionAssert.AreEqual({"dev"}, Aliases())
-        Assert.AreEqual("User Id=oe_user;Password=oe_pass;Data Source=(DESCRIPTION=(ADDRESS=(PROTOCOL=tcp)(HOST=localhost)(PORT=5432))(CONNECT_DATA=(SERVICE_NAME=oe_test1)));", SavedConnection("dev"))
+        Assert.AreEqual("User Id=oe_user;Password=oe_pass;Data Source=""(DESCRIPTION=(ADDRESS=(PROTOCOL=tcp)(HOST=localhost)(PORT=5432))(CONNECT_DATA=(SERVICE_NAME=oe_test1)))""", SavedConnection("dev"))
     End Sub
 
     <Test>

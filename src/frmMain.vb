@@ -233,7 +233,7 @@ Public Class frmMain
         My.Application.Log.WriteEntry(Me.GetType().Name + "." + Reflection.MethodInfo.GetCurrentMethod().Name, TraceEventType.Start)
         '入力チェック
         Dim dto As InputDto = SetToDto()
-        If Not (CheckInput((dto))) Then
+        If Not CheckInput(dto) Then
             Return
         End If
 
@@ -272,12 +272,12 @@ Public Class frmMain
                     ' with columns 1 and 3 checked, the folders of those two aliases are compared.
                     If winmergeToolStripMenuItem.Checked AndAlso dto.HostInfoList.Count >= 2 Then
                         'Winmerge起動
-                        Dim l = """" + dto.PathName + "\" + dto.HostInfoList(0).HostName() + """"
-                        Dim r = """" + dto.PathName + "\" + dto.HostInfoList(1).HostName() + """"
+                        Dim l = """" + dto.PathName + "\" + dto.HostInfoList(0).HostName + """"
+                        Dim r = """" + dto.PathName + "\" + dto.HostInfoList(1).HostName + """"
                         Dim exename As String = "winmerge.exe"
                         ' /r asks WinMerge for a recursive folder compare. Both paths are quoted
                         ' because aliases or the output path may contain spaces.
-                        Dim newProcess As Process = Process.Start(exename, "/r " + l + " " + r)
+                        Process.Start(exename, "/r " + l + " " + r)
                     End If
                 Case DialogResult.Cancel
                     MessageBox.Show("キャンセルされました。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -303,7 +303,7 @@ Public Class frmMain
 
     Private Sub logToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles logToolStripMenuItem.Click
         If frmLog.WindowState = FormWindowState.Minimized Then
-            frmLog.WindowState = (FormWindowState.Normal)
+            frmLog.WindowState = FormWindowState.Normal
         Else
             ' Places the log window against the right edge of the main form unless it is being
             ' restored from minimized.

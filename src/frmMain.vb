@@ -123,7 +123,7 @@ Public Class frmMain
         Dim objectFlag As Boolean
         ' HostInfoList must hold three entries, one per connection column. The message title shows
         ' the 1-based column.
-        For Index As Integer = 0 To 2
+        For Index As Integer = 0 To AppConst.HOST_COUNT - 1
             If dto.HostInfoList(Index).IsTarget Then
                 hostFlag = True
                 If String.Empty.Equals(dto.HostInfoList(Index).HostName) Then
@@ -138,7 +138,7 @@ Public Class frmMain
         End If
         ' Entries 0-6 are the seven checkboxes above Table; Table and View are flags of their own
         ' but count as a selected object too.
-        For Index As Integer = 0 To 6
+        For Index As Integer = 0 To AppConst.OBJ_COUNT - 1
             If dto.ObjectList(Index) Then
                 objectFlag = True
             End If
@@ -171,12 +171,12 @@ Public Class frmMain
     Private Function SetToDto() As InputDto
         Dim dto As New InputDto
         'ホスト設定
-        For Index As Integer = 0 To 2
+        For Index As Integer = 0 To AppConst.HOST_COUNT - 1
             dto.HostInfoList(Index).HostName = CType(FindControl(Me.TableLayoutPanel1, "cmbCon" + (Index + 1).ToString), ComboBox).Text
             dto.HostInfoList(Index).IsTarget = CType(FindControl(Me.TableLayoutPanel1, "chkCon" + (Index + 1).ToString), CheckBox).Checked
         Next
         'オブジェクトtrue/false
-        For Index As Integer = 0 To 6
+        For Index As Integer = 0 To AppConst.OBJ_COUNT - 1
             ' chkObject1-7 map to ObjectList 0-6, so the checkbox numbering and list order must
             ' stay aligned.
             dto.ObjectList(Index) = CType(FindControl(Me.TableLayoutPanel2, "chkObject" & (Index + 1).ToString), CheckBox).Checked
